@@ -13,7 +13,9 @@ Public Class Form1
 
         ' An empty path does nothing and shows no message.
         If Not (String.IsNullOrEmpty(srchDir)) Then
-
+            ' Each search shows its own rows alone, and the button waits until it ends.
+            dgv1.Rows.Clear()
+            btn_Search.Enabled = False
 
             Try
                 Dim srchFiles As IEnumerable(Of String)
@@ -49,7 +51,8 @@ Public Class Form1
             Catch ex As Exception
                 MsgBox(ex.Message.ToString())
 
-
+            Finally
+                btn_Search.Enabled = True
             End Try
         End If
 

@@ -97,6 +97,10 @@ Public Class Form1Tests
     Public Sub Search_ListsFilesWithExtensionAndVersion_ThenSaysComplete()
         Assert.Equal({"Search Complete"}, Search(folder, ".dll", False))
         Assert.Equal({Row("plain.dll"), Row("versioned.dll")}, Rows())
+
+        ' A second search replaces the rows of the first.
+        Search(folder, ".txt", False)
+        Assert.Equal({Row("notes.txt")}, Rows())
     End Sub
 
     <Fact>
