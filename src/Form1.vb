@@ -49,7 +49,7 @@ Public Class Form1
                 MsgBox("Search Complete", MsgBoxStyle.Information)
 
             Catch ex As Exception
-                MsgBox(ex.Message.ToString())
+                MsgBox(ex.Message)
 
             Finally
                 btn_Search.Enabled = True
@@ -65,7 +65,7 @@ Public Class Form1
         End With
 
         If (FolderBrowserDialog1.ShowDialog() = DialogResult.OK) Then
-            input_SearchDirectory.Text = FolderBrowserDialog1.SelectedPath.ToString()
+            input_SearchDirectory.Text = FolderBrowserDialog1.SelectedPath
 
         End If
     End Sub
