@@ -1,5 +1,4 @@
-' The four jobs of FileVersions, run through Form1 as My.Application joins it: start, choose a folder,
-' search, remember the choices.
+' FileVersions through Form1 and My.Application: start, choose a folder, search, remember the choices.
 Public Class Form1Tests
     Implements IDisposable
 
